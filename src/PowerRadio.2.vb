@@ -1471,7 +1471,7 @@ Partial Public Class PowerRadio
         'PowerRadio
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(192.0!, 192.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(480, 748)
         Me.Controls.Add(Me.TextBox)
         Me.Controls.Add(Me.p15)

@@ -204,7 +204,7 @@ Partial Public Class PowerRadio
                     Dim RDSweekday As String
                     Dim UTCdate As String
                     ret = RdsGetDate(localtimeOffset, localHour, localMinute, Year, StationMonth, StationDay, CountryID, incrdown, incrup)
-                    RDSweekday = RdsWeekDay(CountryID)
+                    RDSweekday = Me.RdsWeekDay(CountryID)
                     UTCdate = RDSweekday & ".  " _
                     & Format(StationDay, "00") & "." _
                     & Format(StationMonth, "00") & "." _
@@ -321,6 +321,30 @@ Partial Public Class PowerRadio
 
         tmr.Enabled = True
 
+    End Sub
+
+    Private Sub UpdateVolumeBars()
+        Dim vol As Integer
+        FMGetProp(hFM, FMPropID.FMPROP_VOLUME, vol)
+        LightBars("VOL", vol)
+    End Sub
+
+    Private Sub UpdateRSSIbars()
+        Dim rssi As Integer
+        FMGetProp(hFM, FMPropID.FMPROP_RSSI, rssi)
+        RSSIlbl.Text = rssi.ToString
+        LightBars("RSSI", rssi)
+        ' tmr_Tick counts this down once, so it is armed again here to keep the meter following.
+        RSSIupdDur = 4
+    End Sub
+
+    ''' <summary>
+    ''' Lights as many of the bars prefix1 to prefix15 as level (0 to 100) covers.
+    ''' </summary>
+    Private Sub LightBars(ByVal prefix As String, ByVal level As Integer)
+        For i As Integer = 1 To 15
+            FindControl(prefix & i, Me).BackColor = IIf(i * 100 <= level * 15, Color.Gold, Color.DarkGoldenrod)
+        Next
     End Sub
 
     ''' <summary>

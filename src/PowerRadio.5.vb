@@ -23,6 +23,8 @@ Partial Public Class PowerRadio
     Dim presetok As Integer = -1
     Dim g_MinSeekRSSI As Integer = 7
     Dim g_Band As Integer = 0
+    Dim b As Integer
+    Dim c As Integer
     
 #End Region
 
@@ -35,23 +37,29 @@ Partial Public Class PowerRadio
     Dim WithEvents CtxPreset_ClearPreset As New MenuItem()
     Dim WithEvents CtxPreset_EditName As New MenuItem()
     Dim CtxScan As New ContextMenu()
-    Dim CtxScan_ScanBand As New MenuItem()
-    Dim CtxScan_SetRSSI As New MenuItem()
-    Dim CtxScan_SetRSSI0 As New MenuItem()
-    Dim CtxScan_SetRSSI1 As New MenuItem()
-    Dim CtxScan_SetRSSI2 As New MenuItem()
-    Dim CtxScan_SetRSSI3 As New MenuItem()
-    Dim CtxScan_SetRSSI4 As New MenuItem()
-    Dim CtxScan_SetRSSI5 As New MenuItem()
-    Dim CtxScan_SetRSSI6 As New MenuItem()
-    Dim CtxScan_SetRSSI7 As New MenuItem()
-    Dim CtxScan_SetRSSI8 As New MenuItem()
-    Dim CtxScan_SetRSSI9 As New MenuItem()
-    Dim CtxScan_SetBand As New MenuItem()
-    Dim CtxScan_SetBandCCIR As New MenuItem()
-    Dim CtxSCan_SetBandJPN As New MenuItem()
-    Dim CtxScan_SetBandWIDEJPN As New MenuItem()
-    Dim tmr As New Timer()
+    Dim WithEvents CtxScan_ScanBand As New MenuItem()
+    ''' <summary>
+    ''' The parent of ten threshold choices, numbered 0 through 9, one menu item per level.
+    ''' </summary>
+    Dim WithEvents CtxScan_SetRSSI As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI0 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI1 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI2 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI3 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI4 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI5 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI6 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI7 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI8 As New MenuItem()
+    Dim WithEvents CtxScan_SetRSSI9 As New MenuItem()
+    ''' <summary>
+    ''' The parent of three band choices: CCIR, JPN and WIDEJPN.
+    ''' </summary>
+    Dim WithEvents CtxScan_SetBand As New MenuItem()
+    Dim WithEvents CtxScan_SetBandCCIR As New MenuItem()
+    Dim WithEvents CtxSCan_SetBandJPN As New MenuItem()
+    Dim WithEvents CtxScan_SetBandWIDEJPN As New MenuItem()
+    Dim WithEvents tmr As New Timer()
     ''' <summary>
     ''' 16 entries, indexed by the 4-bit coverage-area code.
     ''' </summary>
@@ -70,7 +78,7 @@ Partial Public Class PowerRadio
     Public Sub New()
         InitializeComponent()
         ControlBox = False
-        app_path = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        app_path = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         ' Registers the bundled font file from the application folder. The result in ret is not
         ' checked.
         ret = AddFontResource(app_path + "\DS-DIGIB.ttf")

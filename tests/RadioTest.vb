@@ -1,0 +1,44 @@
+''' <summary>
+''' Starts the form as Sub Main builds it, on a PowerRadio.ini that the test writes beside the
+''' program, and ends it after the test. The tuner stand-in is one device, so tests run one at a time.
+''' </summary>
+Public MustInherit Class RadioTest
+    Implements IDisposable
+
+    Protected Shared ReadOnly IniPath As String = Path.Combine(Path.GetDirectoryName(GetType(Global.PowerRadio.PowerRadio).Assembly.Location), "PowerRadio.ini")
+    Protected Form As Global.PowerRadio.PowerRadio
+
+    ''' <summary>Writes ini as PowerRadio.ini, or deletes it when ini is Nothing, then shows the form.</summary>
+    Protected Sub Start(ByVal ini As String)
+        If ini Is Nothing Then File.Delete(IniPath) Else File.WriteAllText(IniPath, ini)
+        Form = Global.PowerRadio.My.MyProject.Forms.PowerRadio
+        Form.Show()
+    End Sub
+
+    ''' <summary>Runs the message loop until condition holds; fails after ten seconds.</summary>
+    Protected Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim deadline As Date = Date.Now.AddSeconds(10)
+        Do Until condition()
+            If Date.Now > deadline Then Throw New TimeoutException("the form never reached the awaited state")
+            Pump(10)
+        Loop
+    End Sub
+
+    Protected Shared Sub Pump(ByVal milliseconds As Integer)
+        Dim deadline As Date = Date.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop While Date.Now < deadline
+    End Sub
+
+    ''' <summary>Raises a protected event method of a control, such as OnClick, as the framework does.</summary>
+    Protected Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>Ends the form by its power button, which stops its timer and callbacks.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Form IsNot Nothing AndAlso Not Form.IsDisposed Then Raise(Form.pwr, "OnClick", EventArgs.Empty)
+    End Sub
+End Class
