@@ -92,6 +92,14 @@ Partial Public Class PowerRadio
             ' same hash make Add throw here. The stored indexes are only valid while Me.Controls
             ' keeps its construction-time order.
             chash.Add(ctl.Name.GetHashCode, Me.Controls.IndexOf(ctl))
+            ' A click on a button panel lands on the label or picture inside it, so their left
+            ' button is handed on to the panel's own MouseDown and MouseUp handlers.
+            If TypeOf ctl Is Panel Then
+                For Each child As Control In ctl.Controls
+                    AddHandler child.MouseDown, Sub(s As Object, e As MouseEventArgs) PassToPanel(s, e, "OnMouseDown")
+                    AddHandler child.MouseUp, Sub(s As Object, e As MouseEventArgs) PassToPanel(s, e, "OnMouseUp")
+                Next
+            End If
         Next
         frequency.Text = "WAIT"
         PSname.Text = "LOADING"
@@ -179,6 +187,14 @@ Partial Public Class PowerRadio
         CtxScan_SetBandWIDEJPN.Text = "World (76.0-108.0 MHz)"
         CtxScan_SetBand.MenuItems.Add(CtxScan_SetBandWIDEJPN)
         scan.ContextMenu = CtxScan
+    End Sub
+
+    Private Sub PassToPanel(ByVal sender As Object, ByVal e As MouseEventArgs, ByVal handler As String)
+        Dim child As Control = CType(sender, Control)
+        If e.Button = MouseButtons.Left Then
+            GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(child.Parent, _
+                New Object() {New MouseEventArgs(e.Button, e.Clicks, e.X + child.Left, e.Y + child.Top, e.Delta)})
+        End If
     End Sub
 
     Private Sub audiopath_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles audiopath.MouseDown

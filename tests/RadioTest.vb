@@ -37,6 +37,25 @@ Public MustInherit Class RadioTest
         GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
     End Sub
 
+    ''' <summary>A left button press on a control, delivered to it as a click on it is.</summary>
+    Protected Shared Sub Press(ByVal target As Control)
+        Raise(target, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+    End Sub
+
+    Protected Shared Sub Release(ByVal target As Control)
+        Raise(target, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+    End Sub
+
+    Protected Shared Sub ClickOn(ByVal target As Control)
+        Press(target)
+        Release(target)
+    End Sub
+
+    ''' <summary>Reads the tuner; the stand-in is one device, so any handle reaches it.</summary>
+    Protected Shared Function TunerValue(ByVal prop As FMPropID) As Integer
+        FMGetProp(0, prop, TunerValue)
+    End Function
+
     ''' <summary>Ends the form by its power button, which stops its timer and callbacks.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         If Form IsNot Nothing AndAlso Not Form.IsDisposed Then Raise(Form.pwr, "OnClick", EventArgs.Empty)
