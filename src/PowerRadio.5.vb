@@ -460,6 +460,42 @@ Partial Public Class PowerRadio
         End Select
 
     End Sub
+    Private Sub CtxScan_ScanBand_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CtxScan_ScanBand.Click
+        ScanBand(0)
+    End Sub
+    ''' <summary>
+    ''' The captions are the levels 0 to 9. The next scan sends the level to the tuner.
+    ''' </summary>
+    Private Sub CtxScan_SetRSSI_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CtxScan_SetRSSI0.Click, CtxScan_SetRSSI1.Click, CtxScan_SetRSSI2.Click, CtxScan_SetRSSI3.Click, CtxScan_SetRSSI4.Click, CtxScan_SetRSSI5.Click, CtxScan_SetRSSI6.Click, CtxScan_SetRSSI7.Click, CtxScan_SetRSSI8.Click, CtxScan_SetRSSI9.Click
+        Dim menuitm As MenuItem
+        g_MinSeekRSSI = CInt(CType(sender, MenuItem).Text)
+        For Each menuitm In CtxScan_SetRSSI.MenuItems
+            menuitm.Checked = menuitm Is sender
+        Next
+    End Sub
+    ''' <summary>
+    ''' The band items stand in the order of g_Band: CCIR, Japan, World. The next scan sends it.
+    ''' </summary>
+    Private Sub CtxScan_SetBand_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CtxScan_SetBandCCIR.Click, CtxSCan_SetBandJPN.Click, CtxScan_SetBandWIDEJPN.Click
+        Dim menuitm As MenuItem
+        g_Band = CType(sender, MenuItem).Index
+        For Each menuitm In CtxScan_SetBand.MenuItems
+            menuitm.Checked = menuitm Is sender
+        Next
+    End Sub
+    ''' <summary>
+    ''' Ends "edit name" on Enter or when the box loses focus: the typed text goes into the
+    ''' name label recorded in TextBox.Tag.
+    ''' </summary>
+    Private Sub TextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox.KeyDown
+        If e.KeyCode = Keys.Enter Then TextBox_LostFocus(sender, e)
+    End Sub
+    Private Sub TextBox_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox.LostFocus
+        If TextBox.Visible Then
+            FindControl(TextBox.Tag, Me).Text = TextBox.Text
+            TextBox.Visible = False
+        End If
+    End Sub
 #End Region
 
 End Class

@@ -51,6 +51,20 @@ Public MustInherit Class RadioTest
         Release(target)
     End Sub
 
+    ''' <summary>
+    ''' Chooses an item of a control's context menu as if the menu had been opened on that control.
+    ''' </summary>
+    Protected Shared Sub Choose(ByVal target As Control, ByVal ParamArray path() As Integer)
+        Dim menu As Menu = target.ContextMenu
+        ' The menu's source control, which only showing the menu sets.
+        Array.Find(GetType(ContextMenu).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance), _
+            Function(f) f.FieldType Is GetType(Control)).SetValue(menu, target)
+        For Each index As Integer In path
+            menu = menu.MenuItems(index)
+        Next
+        CType(menu, MenuItem).PerformClick()
+    End Sub
+
     ''' <summary>Reads the tuner; the stand-in is one device, so any handle reaches it.</summary>
     Protected Shared Function TunerValue(ByVal prop As FMPropID) As Integer
         FMGetProp(0, prop, TunerValue)
