@@ -221,8 +221,6 @@ int FMGetProp(int handle, int prop, int *value)
     case PROP_AUDIOPATH: *value = audiopath; break;
     case PROP_STEREOBLEND: *value = blend; break;
     case PROP_MONO: *value = mono; break;
-    case PROP_BAND: *value = band; break;
-    case PROP_MIN_SEEK_RSSI: *value = min_seek; break;
     case PROP_RSSI: s = tuned(); *value = s ? s->signal : 0; break;
     default: ok = 0;
     }
