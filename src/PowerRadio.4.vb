@@ -432,6 +432,7 @@ Partial Public Class PowerRadio
         vol -= 6.67
         If vol < 0 Then vol = 0
         FMSetProp(hFM, FMPropID.FMPROP_VOLUME, vol)
+        UpdateVolumeBars()
         btnRepeatWait = 3
         btnRepeatAction = RepeatAction.REPvoldown
     End Sub
