@@ -303,7 +303,7 @@ Partial Public Class PowerRadio
     ''' </summary>
     Private Function PresetsLoad()
         If Not File.Exists(app_path + "\PowerRadio.ini") Then Return False
-        Dim sin As StreamReader = New StreamReader(app_path + "\PowerRadio.ini")
+        Using sin As StreamReader = New StreamReader(app_path + "\PowerRadio.ini")
         Dim line As String
         Dim srline() As String
         Dim presetval() As String
@@ -312,15 +312,14 @@ Partial Public Class PowerRadio
         While Not sin.EndOfStream
             line = sin.ReadLine
             ReDim srline(1)
-            ' A value containing "=" is cut at the second "=". A line without "=" has no
+            ' Only the first "=" splits, so a value may contain "=". A line without "=" has no
             ' srline(1).
-            srline = Split(line, "=")
+            srline = Split(line, "=", 2)
             If UCase(Microsoft.VisualBasic.Left(srline(0), 6)) = "PRESET" Then
                 ReDim presetval(1)
-                ' Text is split at the comma: the part before it is the frequency label and the
-                ' part after it is the name. A name containing a comma keeps only the part up to
-                ' its first comma.
-                presetval = Split(srline(1), ",")
+                ' Text is split at the first comma: the part before it is the frequency label and
+                ' the rest is the name, which may contain commas.
+                presetval = Split(srline(1), ",", 2)
                 ' The digits after "Preset" give the slot. For example, "Preset12" gives slot 12,
                 ' while "Preset" alone leaves an empty string for CInt.
                 presetnum = CInt(Microsoft.VisualBasic.Right(srline(0), srline(0).Length - 6))
@@ -370,12 +369,12 @@ Partial Public Class PowerRadio
                 End If
             End If
         End While
-        sin.Close()
+        End Using
         Return True
     End Function
     Private Sub PresetsSave()
         ' Replaces the whole file on every save.
-        Dim sout As StreamWriter = New StreamWriter(app_path + "\PowerRadio.ini", False)
+        Using sout As StreamWriter = New StreamWriter(app_path + "\PowerRadio.ini", False)
         Dim dt As Integer
         Dim p As Integer = 1
         Dim presetf As Label, presetn As Label
@@ -400,7 +399,7 @@ Partial Public Class PowerRadio
         ' there.
         sout.WriteLine("FMBand=" & g_Band)
         sout.WriteLine("MinSeekRSSI=" & g_MinSeekRSSI)
-        sout.Close()
+        End Using
     End Sub
     Private Sub CtxPreset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CtxPreset_ClearPreset.Click, CtxPreset_StoreStation.Click, CtxPreset_EditName.Click
         Dim mi As MenuItem
