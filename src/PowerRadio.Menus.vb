@@ -23,8 +23,8 @@ Partial Public Class PowerRadio
     Dim presetok As Integer = -1
     Dim g_MinSeekRSSI As Integer = 7
     Dim g_Band As Integer = 0
-    Dim b As Integer
-    Dim c As Integer
+    Dim scanReturnFrequency As Integer
+    Dim scanPresetSlot As Integer
     
 #End Region
 
@@ -57,7 +57,7 @@ Partial Public Class PowerRadio
     ''' </summary>
     Dim WithEvents CtxScan_SetBand As New MenuItem()
     Dim WithEvents CtxScan_SetBandCCIR As New MenuItem()
-    Dim WithEvents CtxSCan_SetBandJPN As New MenuItem()
+    Dim WithEvents CtxScan_SetBandJPN As New MenuItem()
     Dim WithEvents CtxScan_SetBandWIDEJPN As New MenuItem()
     Dim WithEvents tmr As New Timer()
     ''' <summary>
@@ -182,8 +182,8 @@ Partial Public Class PowerRadio
         CtxScan.MenuItems.Add(CtxScan_SetBand)
         CtxScan_SetBandCCIR.Text = "CCIR (87.5-108.0 MHz)"
         CtxScan_SetBand.MenuItems.Add(CtxScan_SetBandCCIR)
-        CtxSCan_SetBandJPN.Text = "Japan (76.0-91.0 MHz)"
-        CtxScan_SetBand.MenuItems.Add(CtxSCan_SetBandJPN)
+        CtxScan_SetBandJPN.Text = "Japan (76.0-91.0 MHz)"
+        CtxScan_SetBand.MenuItems.Add(CtxScan_SetBandJPN)
         CtxScan_SetBandWIDEJPN.Text = "World (76.0-108.0 MHz)"
         CtxScan_SetBand.MenuItems.Add(CtxScan_SetBandWIDEJPN)
         scan.ContextMenu = CtxScan
@@ -475,7 +475,7 @@ Partial Public Class PowerRadio
     ''' <summary>
     ''' The band items stand in the order of g_Band: CCIR, Japan, World. The next scan sends it.
     ''' </summary>
-    Private Sub CtxScan_SetBand_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CtxScan_SetBandCCIR.Click, CtxSCan_SetBandJPN.Click, CtxScan_SetBandWIDEJPN.Click
+    Private Sub CtxScan_SetBand_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CtxScan_SetBandCCIR.Click, CtxScan_SetBandJPN.Click, CtxScan_SetBandWIDEJPN.Click
         Dim menuitm As MenuItem
         g_Band = CType(sender, MenuItem).Index
         For Each menuitm In CtxScan_SetBand.MenuItems

@@ -52,15 +52,15 @@ Partial Public Class PowerRadio
         Select Case g_Band
             Case 0
                 CtxScan_SetBandCCIR.Checked = True
-                CtxSCan_SetBandJPN.Checked = False
+                CtxScan_SetBandJPN.Checked = False
                 CtxScan_SetBandWIDEJPN.Checked = False
             Case 1
-                CtxSCan_SetBandJPN.Checked = True
+                CtxScan_SetBandJPN.Checked = True
                 CtxScan_SetBandCCIR.Checked = False
                 CtxScan_SetBandWIDEJPN.Checked = False
             Case 2
                 CtxScan_SetBandWIDEJPN.Checked = True
-                CtxSCan_SetBandJPN.Checked = False
+                CtxScan_SetBandJPN.Checked = False
                 CtxScan_SetBandCCIR.Checked = False
         End Select
 
@@ -80,7 +80,7 @@ Partial Public Class PowerRadio
                 Me.Invoke(d, New Object() {why})
             End If
         Else
-            Dim incrdown, incrup, found, RDSpresent, AFenhRecv As Integer
+            Dim isStereo, isArtificialHead, isCompressed, hasDynamicPTY, AFenhRecv As Integer
             Dim stringPS As StringBuilder
             Dim CountryID, CoverageAreaID, ProgramReferenceID, ProgramTypeID, ProgramTypeInternationalID As Integer
 
@@ -148,11 +148,11 @@ Partial Public Class PowerRadio
                     PTY.ForeColor = Color.Gold
                     MS.ForeColor = IIf(ProgramTypeInternationalID <> 0, Color.Gold, Color.DarkGoldenrod)
                     'Decoder identification
-                    ret = RdsGetDI(found, RDSpresent, incrdown, incrup)
-                    DIstereo.ForeColor = IIf(found <> 0, Color.Gold, Color.DarkGoldenrod)
-                    DIart.ForeColor = IIf(RDSpresent <> 0, Color.Gold, Color.DarkGoldenrod)
-                    DIcompressed.ForeColor = IIf(incrdown <> 0, Color.Gold, Color.DarkGoldenrod)
-                    DIdynPTY.ForeColor = IIf(incrup <> 0, Color.Gold, Color.DarkGoldenrod)
+                    ret = RdsGetDI(isStereo, isArtificialHead, isCompressed, hasDynamicPTY)
+                    DIstereo.ForeColor = IIf(isStereo <> 0, Color.Gold, Color.DarkGoldenrod)
+                    DIart.ForeColor = IIf(isArtificialHead <> 0, Color.Gold, Color.DarkGoldenrod)
+                    DIcompressed.ForeColor = IIf(isCompressed <> 0, Color.Gold, Color.DarkGoldenrod)
+                    DIdynPTY.ForeColor = IIf(hasDynamicPTY <> 0, Color.Gold, Color.DarkGoldenrod)
                     'Radiotext+, clock, EON
                     Dim RTplusText, EONtext, ClockAvail As Integer
                     ret = RdsGetGroupInfo(RTplusText, EONtext, ClockAvail)
@@ -201,11 +201,12 @@ Partial Public Class PowerRadio
                     Dim Year As Integer
                     Dim localtimeOffset As Integer
                     Dim localMinute, localHour As Integer
-                    Dim RDSweekday As String
+                    Dim dayOfWeek, week, weekYear As Integer
+                    Dim weekdayName As String
                     Dim UTCdate As String
-                    ret = RdsGetDate(localtimeOffset, localHour, localMinute, Year, StationMonth, StationDay, CountryID, incrdown, incrup)
-                    RDSweekday = Me.RdsWeekDay(CountryID)
-                    UTCdate = RDSweekday & ".  " _
+                    ret = RdsGetDate(localtimeOffset, localHour, localMinute, Year, StationMonth, StationDay, dayOfWeek, week, weekYear)
+                    weekdayName = RdsWeekDay(dayOfWeek)
+                    UTCdate = weekdayName & ".  " _
                     & Format(StationDay, "00") & "." _
                     & Format(StationMonth, "00") & "." _
                     & Format(Year, "0000") & "  "
@@ -215,9 +216,8 @@ Partial Public Class PowerRadio
                     ' The offset is counted in half hours. An offset of 3 shows "UTC+1.5", and an
                     ' offset of 0 shows "UTC0".
                     UTCdate &= IIf(localtimeOffset > 0, "UTC+", "UTC") & Format(localtimeOffset / 2, "#0.#") & "    "
-                    ' incrdown and incrup are reused here as the last two outputs of RdsGetDate,
-                    ' printed with two and four digits.
-                    UTCdate = UTCdate & "KW " & Format(incrdown, "00") & "/" & Format(incrup, "0000")
+                    ' The week and its year are printed with two and four digits.
+                    UTCdate = UTCdate & "KW " & Format(week, "00") & "/" & Format(weekYear, "0000")
                     RdsDate.Text = UTCdate
             End Select
         End If
@@ -348,22 +348,22 @@ Partial Public Class PowerRadio
     End Sub
 
     ''' <summary>
-    ''' Two-phase scan. When fspending is False, this mutes, saves the current frequency in b,
-    ''' starts at 108000 kHz and seeks forward. While scanning, reason 1 stores the station in the
-    ''' next preset, and reason 2 restores b and unmutes.
+    ''' Two-phase scan. When fspending is False, this mutes, saves the current frequency in
+    ''' scanReturnFrequency, starts at 108000 kHz and seeks forward. While scanning, reason 1 stores
+    ''' the station in the next preset, and reason 2 restores scanReturnFrequency and unmutes.
     ''' </summary>
     Private Sub ScanBand(ByVal reason As Object)
 
         If fspending Then
             If reason = 2 Then 'scan end
                 fspending = 0
-                ret = FMSetProp(hFM, FMPropID.FMPROP_FREQUENCY, b)
+                ret = FMSetProp(hFM, FMPropID.FMPROP_FREQUENCY, scanReturnFrequency)
                 'NOW SET MUTE FALSE!
                 ret = FMSetProp(hFM, FMPropID.FMPROP_MUTE, 0)
 
 
                 ' If no presets were loaded, the scan result replaces the saved frequency: the
-                ' first found preset, p1f, is tuned instead of b.
+                ' first found preset, p1f, is tuned instead of scanReturnFrequency.
                 If Not presetok Then 'if presets not read, tune to the first preset
                     Dim ctl As Control
                     ctl = FindControl("p1f", Me)
@@ -373,17 +373,17 @@ Partial Public Class PowerRadio
                 tmr.Enabled = True
             Else
                 If reason = 1 Then 'station found, continue scan
-                    ' c is the next preset slot, starting at 1. Stations found after
-                    ' PRESET_BUTTON_COUNT slots are filled are not stored, but seeking goes on
-                    ' until reason 2.
-                    If c <= PRESET_BUTTON_COUNT Then
-                        Dim ctl As Label = CType(FindControl("p" + CStr(c).Trim + "f", Me), Label)
-                        Dim ctl2 As Label = CType(FindControl("p" + CStr(c).Trim + "n", Me), Label)
+                    ' scanPresetSlot is the next preset slot, starting at 1. Stations found
+                    ' after PRESET_BUTTON_COUNT slots are filled are not stored, but seeking goes
+                    ' on until reason 2.
+                    If scanPresetSlot <= PRESET_BUTTON_COUNT Then
+                        Dim ctl As Label = CType(FindControl("p" + CStr(scanPresetSlot).Trim + "f", Me), Label)
+                        Dim ctl2 As Label = CType(FindControl("p" + CStr(scanPresetSlot).Trim + "n", Me), Label)
                         ' 87500 kHz is stored as "87.5". Preset tuning multiplies by 1000 to get
                         ' back to kHz.
                         ctl.Text = Format(g_frequency / 1000, "##0.0")
                         ctl2.Text = ""
-                        c += 1
+                        scanPresetSlot += 1
                     End If
                 End If
                 fspending = True
@@ -397,10 +397,10 @@ Partial Public Class PowerRadio
             ret = FMSetProp(hFM, FMPropID.FMPROP_MIN_SEEK_RSSI, g_MinSeekRSSI)
             'DON'T SET UNMUTE YET - to avoid noise until actual fequency is passed to SDR 
             ret = FMSetProp(hFM, FMPropID.FMPROP_MUTE, 1)
-            ret = FMGetProp(hFM, FMPropID.FMPROP_FREQUENCY, b)
+            ret = FMGetProp(hFM, FMPropID.FMPROP_FREQUENCY, scanReturnFrequency)
             ret = FMSetProp(hFM, FMPropID.FMPROP_FREQUENCY, 108000)
             fspending = True
-            c = 1
+            scanPresetSlot = 1
             ret = FMSeek(hFM, FMSeekCmd.FMSeek_Forward)
         End If
 
