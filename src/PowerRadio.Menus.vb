@@ -311,12 +311,10 @@ Partial Public Class PowerRadio
         Dim presetf As Label, presetn As Label
         While Not sin.EndOfStream
             line = sin.ReadLine
-            ReDim srline(1)
             ' Only the first "=" splits, so a value may contain "=". A line without "=" has no
             ' srline(1).
             srline = Split(line, "=", 2)
             If UCase(Microsoft.VisualBasic.Left(srline(0), 6)) = "PRESET" Then
-                ReDim presetval(1)
                 ' Text is split at the first comma: the part before it is the frequency label and
                 ' the rest is the name, which may contain commas.
                 presetval = Split(srline(1), ",", 2)
@@ -325,7 +323,7 @@ Partial Public Class PowerRadio
                 presetnum = CInt(Microsoft.VisualBasic.Right(srline(0), srline(0).Length - 6))
                 ' Only slots 1 to 15 exist, and other numbers are skipped. A repeated slot
                 ' overwrites the earlier one.
-                If presetnum > 0 And presetnum <= 15 Then
+                If presetnum > 0 And presetnum <= PRESET_BUTTON_COUNT Then
                     ' chash finds the preset panel pN, and FindControl then looks for its
                     ' frequency label inside that panel.
                     presetf = FindControl("p" + presetnum.ToString + "f", Me.Controls(CInt(chash(("p" + presetnum.ToString).GetHashCode))))
@@ -378,7 +376,7 @@ Partial Public Class PowerRadio
         Dim dt As Integer
         Dim p As Integer = 1
         Dim presetf As Label, presetn As Label
-        Do While p <= 15
+        Do While p <= PRESET_BUTTON_COUNT
             presetf = FindControl("p" + p.ToString + "f", Me.Controls(CInt(chash(("p" + p.ToString).GetHashCode))))
             presetn = FindControl("p" + p.ToString + "n", Me.Controls(CInt(chash(("p" + p.ToString).GetHashCode))))
             ' The labels are written as shown, for example "Preset3=98.5,Name". This is the form

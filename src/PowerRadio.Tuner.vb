@@ -88,11 +88,11 @@ Partial Public Class PowerRadio
                 ' Codes 10 to 14 and 19 reset the display for a new frequency. Code 19 keeps the
                 ' last g_frequency. During a scan, why - 10 becomes the ScanBand reason, so 11
                 ' means a station was found (1) and 12 means the scan has ended (2).
-                Case 10, 11, 12, 13, 14, 19
+                Case 10, 11, 12, 13, 14, UpdateType.UPDFrequency
                     ' Clearing this lets tmr_Tick take the next held-button frequency step,
                     ' because that step waits for fcpending = 0.
                     fcpending = 0
-                    If why <> 19 Then g_frequency = RdsGetFrequency()
+                    If why <> UpdateType.UPDFrequency Then g_frequency = RdsGetFrequency()
                     If fspending Then 'continue scanning
                         PSname.Text = "SCAN"
                         PSname.ForeColor = Color.Gold
@@ -110,8 +110,6 @@ Partial Public Class PowerRadio
                     RdsTxtP.Text = ""
                     TP.ForeColor = Color.DarkGoldenrod
                     TA.ForeColor = Color.DarkGoldenrod
-                    RdsTxt.Text = ""
-                    RdsTxtP.Text = ""
                     coverage.Text = "AREA"
                     coverage.ForeColor = Color.DarkGoldenrod
                     PTY.Text = "PTY"
@@ -191,7 +189,7 @@ Partial Public Class PowerRadio
                         ' text, such as "BYE", moves "HELLO" into RdsTxtP.
                         If (RDSText.Length > RdsTxt.Text.Length) Then If Strings.Left(RDSText, RdsTxt.Text.Length) = RdsTxt.Text Then slidePRE = False
                         If slidePRE Then RdsTxtP.Text = RdsTxt.Text
-                        RdsTxt.Text = RDSText.ToString()
+                        RdsTxt.Text = RDSText
                         ' New text starts scrolling from the left edge.
                         RdsTxt.Left = 0
                     End If
@@ -377,8 +375,8 @@ Partial Public Class PowerRadio
                     ' after PRESET_BUTTON_COUNT slots are filled are not stored, but seeking goes
                     ' on until reason 2.
                     If scanPresetSlot <= PRESET_BUTTON_COUNT Then
-                        Dim ctl As Label = CType(FindControl("p" + CStr(scanPresetSlot).Trim + "f", Me), Label)
-                        Dim ctl2 As Label = CType(FindControl("p" + CStr(scanPresetSlot).Trim + "n", Me), Label)
+                        Dim ctl As Label = CType(FindControl("p" + CStr(scanPresetSlot) + "f", Me), Label)
+                        Dim ctl2 As Label = CType(FindControl("p" + CStr(scanPresetSlot) + "n", Me), Label)
                         ' 87500 kHz is stored as "87.5". Preset tuning multiplies by 1000 to get
                         ' back to kHz.
                         ctl.Text = Format(g_frequency / 1000, "##0.0")
@@ -478,8 +476,6 @@ Partial Public Class PowerRadio
         RdsTxtP.Text = ""
         TP.ForeColor = Color.DarkGoldenrod
         TA.ForeColor = Color.DarkGoldenrod
-        RdsTxt.Text = ""
-        RdsTxtP.Text = ""
         coverage.Text = "AREA"
         coverage.ForeColor = Color.DarkGoldenrod
         PTY.Text = "PTY"
